@@ -1,3 +1,6 @@
+Imports System.IO
+Imports System.Reflection
+
 Public Class Form1Tests
 
     <Fact>
@@ -21,6 +24,61 @@ Public Class Form1Tests
             form.Button2.PerformClick()
         End Using
         Assert.Equal("Mkvalidator", title)
+    End Sub
+
+    <Fact>
+    Public Sub Validate_CancelRunsNothing_OpenRunsConsoleOnChosenFile()
+        Dim video As String = Matroska()
+        Using form As New Form1
+            form.TextBox1.Text = "old.mkv"
+            Answer(form, Sub(dialog) dialog.CancelButton.PerformClick())
+            form.Button1.PerformClick()
+            Assert.Equal("", form.TextBox1.Text)
+            Assert.Null(Field(form, "ProcessId").GetValue(form))
+
+            Answer(form, Sub(dialog) Choose(dialog, video))
+            form.Button1.PerformClick()
+            Assert.NotNull(Field(form, "ProcessId").GetValue(form))
+            Assert.Equal(" /k mkvalidator.exe --details """ & video & """", Arguments(form))
+            Assert.Equal("", form.TextBox1.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Switches_EachSetsTheFlagOfTheNextCheck()
+        Dim video As String = Matroska()
+        Dim flags() As String = {"--no-warn", "--live", "--details", "--divx", "--quick", "--quiet"}
+        Using form As New Form1
+            For n As Integer = 1 To 6
+                CType(form.GroupBox1.Controls("RadioButton" & n), RadioButton).Checked = True
+                Answer(form, Sub(dialog) Choose(dialog, video))
+                form.Button1.PerformClick()
+                Assert.Equal(" /k mkvalidator.exe " & flags(n - 1) & " """ & video & """", Arguments(form))
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>A file with an EBML header whose DocType is matroska, in a folder whose name has a space.</summary>
+    Private Shared Function Matroska() As String
+        Dim video As String = Path.Combine(Path.GetTempPath(), "mk tests", "a.mkv")
+        Directory.CreateDirectory(Path.GetDirectoryName(video))
+        File.WriteAllBytes(video, New Byte() {&H1A, &H45, &HDF, &HA3, &H8B, &H42, &H82, &H88, &H6D, &H61, &H74, &H72, &H6F, &H73, &H6B, &H61})
+        Return video
+    End Function
+
+    Private Shared Function Field(form As Form1, name As String) As FieldInfo
+        Return GetType(Form1).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
+    End Function
+
+    Private Shared Function Arguments(form As Form1) As String
+        Dim console = CType(GetType(Form1).GetProperty("mk_proc", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), Process)
+        Return console.StartInfo.Arguments
+    End Function
+
+    ''' <summary>Types the path into the file dialog's name box and presses Open.</summary>
+    Private Shared Sub Choose(dialog As Form, file As String)
+        dialog.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = file
+        dialog.AcceptButton.PerformClick()
     End Sub
 
     ''' <summary>Shows the form, then hands the next other form that opens (a dialog) to answer.</summary>
