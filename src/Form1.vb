@@ -47,7 +47,8 @@ Public Class Form1
 
         Open_Processes_check()
 
-        Application.[Exit]()
+        ' Application.Exit closes the forms again, raising this event once more.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.[Exit]()
 
     End Sub
 

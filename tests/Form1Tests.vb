@@ -58,6 +58,18 @@ Public Class Form1Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Close_EndsTheLastConsoleAndClosesTheForm()
+        Using console As Process = Process.Start("sleep", "30"), form As New Form1
+            form.Show()
+            Field(form, "ProcessId").SetValue(form, CStr(console.Id))
+            form.Close()
+            Application.DoEvents() ' takes the quit that Application.Exit posts, so later tests still show dialogs
+            Assert.True(console.WaitForExit(5000))
+            Assert.True(form.IsDisposed)
+        End Using
+    End Sub
+
     ''' <summary>A file with an EBML header whose DocType is matroska, in a folder whose name has a space.</summary>
     Private Shared Function Matroska() As String
         Dim video As String = Path.Combine(Path.GetTempPath(), "mk tests", "a.mkv")
