@@ -34,11 +34,11 @@ Public Class Form1Tests
             Answer(form, Sub(dialog) dialog.CancelButton.PerformClick())
             form.Button1.PerformClick()
             Assert.Equal("", form.TextBox1.Text)
-            Assert.Null(Field(form, "ProcessId").GetValue(form))
+            Assert.Null(Field("ProcessId").GetValue(form))
 
             Answer(form, Sub(dialog) Choose(dialog, video))
             form.Button1.PerformClick()
-            Assert.NotNull(Field(form, "ProcessId").GetValue(form))
+            Assert.NotNull(Field("ProcessId").GetValue(form))
             Assert.Equal(" /k mkvalidator.exe --details """ & video & """", Arguments(form))
             Assert.Equal("", form.TextBox1.Text)
         End Using
@@ -62,7 +62,7 @@ Public Class Form1Tests
     Public Sub Close_EndsTheLastConsoleAndClosesTheForm()
         Using console As Process = Process.Start("sleep", "30"), form As New Form1
             form.Show()
-            Field(form, "ProcessId").SetValue(form, CStr(console.Id))
+            Field("ProcessId").SetValue(form, CStr(console.Id))
             form.Close()
             Application.DoEvents() ' takes the quit that Application.Exit posts, so later tests still show dialogs
             Assert.True(console.WaitForExit(5000))
@@ -78,7 +78,7 @@ Public Class Form1Tests
         Return video
     End Function
 
-    Private Shared Function Field(form As Form1, name As String) As FieldInfo
+    Private Shared Function Field(name As String) As FieldInfo
         Return GetType(Form1).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
     End Function
 
