@@ -98,6 +98,8 @@ Public Class Form1
         ' Blocks the form until the user closes the console window.
         mk_proc.WaitForExit()
         mk_proc.Close()
+        ' The console has ended: forget its Id, which the system may give to another process.
+        ProcessId = Nothing
 
         TextBox1.Text = ""
 

@@ -34,11 +34,11 @@ Public Class Form1Tests
             Answer(form, Sub(dialog) dialog.CancelButton.PerformClick())
             form.Button1.PerformClick()
             Assert.Equal("", form.TextBox1.Text)
-            Assert.Null(Field("ProcessId").GetValue(form))
+            Assert.Equal("", Arguments(form))
 
             Answer(form, Sub(dialog) Choose(dialog, video))
             form.Button1.PerformClick()
-            Assert.NotNull(Field("ProcessId").GetValue(form))
+            Assert.Null(Field("ProcessId").GetValue(form)) ' the ended console's Id, which may be reused, is not kept for the close
             Assert.Equal(" /k mkvalidator.exe --details """ & video & """", Arguments(form))
             Assert.Equal("", form.TextBox1.Text)
         End Using
