@@ -48,7 +48,7 @@ Public Class Form1
         Open_Processes_check()
 
         ' Application.Exit closes the forms again, raising this event once more.
-        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.[Exit]()
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
 
     End Sub
 
