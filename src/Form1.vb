@@ -43,7 +43,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub FrmProgramma_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
         Open_Processes_check()
 
